@@ -142,6 +142,33 @@ namespace Denkow4Lib
             this.m_ConnectionPointContainer = (IConnectionPointContainer) container;
         }
 
+        /// <summary>
+        /// Unadvises every sink and releases the connection point; errors are ignored, since
+        /// the control may already be gone.
+        /// </summary>
+        private void Finalize()
+        {
+            Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (_DDenkow4Events_SinkHelper helper in this.m_aEventSinkHelpers)
+                    {
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                }
+            }
+            catch (Exception)
+            {
+            }
+            finally
+            {
+                Monitor.Exit(this);
+            }
+        }
+
         public void Dispose()
         {
             // The finalizer logic runs here directly. SuppressFinalize then stops the collector
@@ -149,6 +176,27 @@ namespace Denkow4Lib
             this.Finalize();
             GC.SuppressFinalize(this);
         }
+    }
+
+    [ComEventInterface(typeof(_DDenkow4Events), typeof(_DDenkow4Events_EventProvider)), TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+    public interface _DDenkow4Events_Event
+    {
+        event _DDenkow4Events_DispStateChangedEventHandler DispStateChanged;
+    }
+
+    [ComImport, Guid("E52035F9-A2CF-4B6B-B056-BB79087D2F9E"), CoClass(typeof(Denkow4Class))]
+    public interface Denkow4 : _DDenkow4, _DDenkow4Events_Event
+    {
+    }
+
+    [ComImport, Guid("D9A0BC8F-BA9A-432C-97EE-DB5114C6C235"), CoClass(typeof(DenkowMessageClass))]
+    public interface DenkowMessage : IDenkowMessage
+    {
+    }
+
+    [ComImport, Guid("4D924019-8A70-4E4E-B7B8-CCC7C960592D"), CoClass(typeof(DenkowBitmapClass))]
+    public interface DenkowBitmap : IDenkowBitmap
+    {
     }
 
     /// <summary>
