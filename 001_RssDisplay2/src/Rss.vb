@@ -39,6 +39,7 @@ Public Class Rss
         Xml.Load(stream)
         ' The response is closed only after Load has read the whole stream.
         res.Close()
+        Successed = True
     End Sub
 
     ' Parse Xml and setup Rss class
