@@ -91,7 +91,7 @@ Public Class frmTop
             Try
                 rss.Load(lvUrl.Items(i).Text)
                 rss.ParseXml()
-            Catch ex As Exception
+            Catch
                 ' The items read before the failure stay listed.
                 rss.Successed = False
             End Try
