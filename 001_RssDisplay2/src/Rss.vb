@@ -36,9 +36,12 @@ Public Class Rss
         Xml = New XmlDocument
         ' With no resolver, external DTDs and entities named in the feed are not fetched.
         Xml.XmlResolver = Nothing
-        Xml.Load(stream)
-        ' The response is closed only after Load has read the whole stream.
-        res.Close()
+        Try
+            Xml.Load(stream)
+        Finally
+            ' The response is closed once Load has read the stream, or has thrown on it.
+            res.Close()
+        End Try
         Successed = True
     End Sub
 
@@ -214,7 +217,7 @@ Public Class Rss
                 rssItem.DcDate = CDate(node.InnerText)
                 rssItem.DcDateValid = True
             ElseIf node.Name = "link" Then
-                rssItem.Link = node.InnerText
+                rssItem.Link = CType(node, XmlElement).GetAttribute("href")
             End If
         Next
     End Sub

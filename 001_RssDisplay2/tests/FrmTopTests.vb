@@ -142,7 +142,20 @@ Public Class FrmTopTests
                                     d.btnClose.PerformClick()
                                 End Sub)
         f.btnRssView.PerformClick()
+        AddUrl(f, Feed(Atom)).Selected = True
+        Dim link As String = Nothing
+        OnDialog(Of frmRssView)(Sub(d) link = d.treeRss.Nodes(0).Nodes(2).Nodes(1).Text)
+        f.btnRssView.PerformClick()
+        Assert.Equal("http://localhost/a", link)
         f.Close()
+    End Sub
+
+    <Fact>
+    Sub RssTextClosesWithOkOnItsButton()
+        OnDialog(Of frmRssText)(Sub(d) d.btnClose.PerformClick())
+        Using d As New frmRssText
+            Assert.Equal(DialogResult.OK, d.ShowDialog())
+        End Using
     End Sub
 
     <Fact>
