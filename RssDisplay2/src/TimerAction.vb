@@ -5,10 +5,10 @@ Public Class TimerAction
     Const id_stop As Integer = 1
 
     ''' <summary>
-    ''' These ids must stay equal to id_start and id_stop, because saved timers store only the id.
+    ''' Saved timers store only the id, so id_start and id_stop must keep their values.
     ''' </summary>
-    Public Shared AcStart As TimerAction = New TimerAction(0, "表示開始")
-    Public Shared AcStop As TimerAction = New TimerAction(1, "表示停止")
+    Public Shared AcStart As TimerAction = New TimerAction(id_start, "表示開始")
+    Public Shared AcStop As TimerAction = New TimerAction(id_stop, "表示停止")
 
     Public Sub New(ByVal i As Integer, ByVal n As String)
         id = i

@@ -61,12 +61,12 @@ Public Class TimerDay
     End Function
 
     Public Function IsAllDay() As Boolean
-        Return dayPattern = &H7F
+        Return dayPattern = All
     End Function
 
     Public Function IsWeekday() As Boolean
         ' Exact match against &H3E, Monday to Friday; adding any weekend day makes this false.
-        Return dayPattern = (&H7F And (Not (Sunday Or Saturday)))
+        Return dayPattern = (All And (Not (Sunday Or Saturday)))
     End Function
 
     Public Function IsWeekEnd() As Boolean

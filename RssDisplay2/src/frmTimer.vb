@@ -24,13 +24,13 @@ Public Class frmTimer
             Dim d As TimerDay
             d = timer.day
 
-            cbSun.Checked = d.IsChecked(0)
-            cbMon.Checked = d.IsChecked(1)
-            cbTue.Checked = d.IsChecked(2)
-            cbWed.Checked = d.IsChecked(3)
-            cbThr.Checked = d.IsChecked(4)
-            cbFri.Checked = d.IsChecked(5)
-            cbSat.Checked = d.IsChecked(6)
+            cbSun.Checked = d.IsChecked(DayOfWeek.Sunday)
+            cbMon.Checked = d.IsChecked(DayOfWeek.Monday)
+            cbTue.Checked = d.IsChecked(DayOfWeek.Tuesday)
+            cbWed.Checked = d.IsChecked(DayOfWeek.Wednesday)
+            cbThr.Checked = d.IsChecked(DayOfWeek.Thursday)
+            cbFri.Checked = d.IsChecked(DayOfWeek.Friday)
+            cbSat.Checked = d.IsChecked(DayOfWeek.Saturday)
 
             cbHour.SelectedIndex = timer.hour
             cbMinute.SelectedIndex = timer.minute
@@ -62,13 +62,13 @@ Public Class frmTimer
     Public Sub saveTimer(ByVal t As TimerItem)
         ' setDay takes a bit flag but IsChecked takes an index; index n pairs with flag 2^n. For
         ' example, Wednesday is index 3 and flag 8.
-        t.day.setDay(1, cbSun.Checked)
-        t.day.setDay(2, cbMon.Checked)
-        t.day.setDay(4, cbTue.Checked)
-        t.day.setDay(8, cbWed.Checked)
-        t.day.setDay(16, cbThr.Checked)
-        t.day.setDay(32, cbFri.Checked)
-        t.day.setDay(64, cbSat.Checked)
+        t.day.setDay(TimerDay.Sunday, cbSun.Checked)
+        t.day.setDay(TimerDay.Monday, cbMon.Checked)
+        t.day.setDay(TimerDay.Tuesday, cbTue.Checked)
+        t.day.setDay(TimerDay.Wednesday, cbWed.Checked)
+        t.day.setDay(TimerDay.Thursday, cbThr.Checked)
+        t.day.setDay(TimerDay.Friday, cbFri.Checked)
+        t.day.setDay(TimerDay.Saturday, cbSat.Checked)
 
         t.hour = cbHour.SelectedIndex
         t.minute = cbMinute.SelectedIndex
