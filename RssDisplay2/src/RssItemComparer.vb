@@ -14,8 +14,8 @@ Public Class RssItemComparer
     Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
         Dim rx, ry As RssItem
 
-        Dim lx As Object = CType(x, System.Windows.Forms.ListViewItem)
-        Dim ly As Object = CType(y, System.Windows.Forms.ListViewItem)
+        Dim lx As System.Windows.Forms.ListViewItem = CType(x, System.Windows.Forms.ListViewItem)
+        Dim ly As System.Windows.Forms.ListViewItem = CType(y, System.Windows.Forms.ListViewItem)
 
         rx = lx.Tag
         ry = ly.Tag

@@ -29,7 +29,7 @@ Public Class frmRssView
     Private oldFormWidth As Integer
     Private oldFormHeight As Integer
     Private hasOldFormSize As Boolean = False
-    Private Sub fromRssView_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmRssView_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Dim width As Integer
         Dim height As Integer
         Dim dx As Integer
