@@ -53,7 +53,7 @@ namespace Denkow4Lib
             // Advise will not match it.
             Guid guid = new Guid(new byte[] { 90, 47, 64, 212, 42, 124, 210, 72, 139, 171, 44, 230, 156, 183, 2, 179 });
             this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out point);
-            this.m_ConnectionPoint = (IConnectionPoint) point;
+            this.m_ConnectionPoint = point;
             // A fresh list goes with every new connection point, matching the reset made in
             // remove.
             this.m_aEventSinkHelpers = new ArrayList();
@@ -78,14 +78,14 @@ namespace Denkow4Lib
                     // handler separately. If Advise throws, the sink is never added and finally
                     // still releases the lock.
                     _DDenkow4Events_SinkHelper sinkObject = new _DDenkow4Events_SinkHelper();
-                    int num3 = 0;
+                    int cookie = 0;
                     // Advise happens before the delegate is stored. An event that arrives in
                     // between reaches a sink whose delegate is still null and is ignored by the
                     // check in DispStateChanged.
-                    this.m_ConnectionPoint.Advise(sinkObject, out num3);
+                    this.m_ConnectionPoint.Advise(sinkObject, out cookie);
                     // The cookie from Advise is kept on the sink because Unadvise needs it to
                     // detach that sink alone.
-                    sinkObject.m_dwCookie = num3;
+                    sinkObject.m_dwCookie = cookie;
                     sinkObject.m_DispStateChangedDelegate = value;
                     this.m_aEventSinkHelpers.Add(sinkObject);
                 }
